@@ -1,0 +1,33 @@
+''' <summary>
+''' Watches, while the program runs a message loop of its own (a modal dialog, the splash's wait),
+''' for a visible form of type T. Once found, Reader reads it into Result, and a modal form is then
+''' closed as its user would.
+''' </summary>
+Friend Class FormWatcher(Of T As Form)
+    Implements IDisposable
+
+    Public Result As String
+    Private ReadOnly Reader As Func(Of T, String)
+    Private WithEvents tmrWatch As New Timer With {.Interval = 50}
+
+    Public Sub New(ByVal Reader As Func(Of T, String))
+        Me.Reader = Reader
+        tmrWatch.Start()
+    End Sub
+
+    Private Sub tmrWatch_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmrWatch.Tick
+        For Each frmOpen As Form In Application.OpenForms
+            If (TypeOf frmOpen Is T) AndAlso frmOpen.Visible Then
+                tmrWatch.Stop()
+                Result = Reader(CType(frmOpen, T))
+                If (frmOpen.Modal) Then frmOpen.Close()
+                Exit For
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        tmrWatch.Dispose()
+    End Sub
+
+End Class
