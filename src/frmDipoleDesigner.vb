@@ -775,7 +775,7 @@ Public Class frmDipoleDesigner
 
         X1 = FEEDLINE_L
         Y1 = ANT_POS + (COAX_WIDTH / 2)
-        CurrX = FEEDLINE_C
+        CurrX = FEEDLINE_L
         CurrY = FEEDLINE_T + (COAX_WIDTH / 2)
         ev.Graphics.DrawLine(pen, X1, Y1, CurrX, CurrY)
 

@@ -1,29 +1,8 @@
 Imports System.Reflection
 
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 Public Class DesignerTests
 
     Private Shared ReadOnly ProgramVersion As String = GetType(frmDipoleDesigner).Assembly.GetName().Version.ToString(3)
-
-    ''' <summary>
-    ''' Shows a new main window as the program does; the donation screen that its Load opens is
-    ''' closed once it shows.
-    ''' </summary>
-    Private Shared Function OpenDesigner() As frmDipoleDesigner
-        Dim frm As New frmDipoleDesigner
-        Using donation As New FormWatcher(Of frmAboutWithDonations)(Function(f) f.lblDonations.Text)
-            frm.Show()
-        End Using
-        Return frm
-    End Function
-
-    ''' <summary>
-    ''' Runs the window's own timer tick, as its 100 ms timer would.
-    ''' </summary>
-    Private Shared Sub Tick(ByVal frm As frmDipoleDesigner)
-        GetType(Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.tmrMain, {EventArgs.Empty})
-    End Sub
 
     Private Shared Sub AssertRow(ByVal Feet As Label, ByVal Inches As Label, ByVal strFeet As String, ByVal strInches As String)
         Assert.Equal(strFeet, Feet.Text)
@@ -206,10 +185,14 @@ Public Class DesignerTests
     <Fact>
     Public Sub ExitSavesWindowPosition()
         Dim frm As frmDipoleDesigner = OpenDesigner()
-        frm.Location = New Point(123, 45)
+        ' Load put the window where the settings file says; the new X always differs from that.
+        Dim ptNew As New Point((frm.Location.X Mod 200) + 1, 45)
+        frm.Location = ptNew
         frm.tsbtnExit.PerformClick()
         Assert.False(frm.Visible)
-        Assert.Equal(New Point(123, 45), Global.DipoleDesigner.My.MySettings.Default.WindowPosition)
+
+        Global.DipoleDesigner.My.MySettings.Default.Reload()
+        Assert.Equal(ptNew, Global.DipoleDesigner.My.MySettings.Default.WindowPosition)
     End Sub
 
 End Class

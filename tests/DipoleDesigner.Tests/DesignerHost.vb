@@ -1,3 +1,33 @@
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs the main window as the program joins it.
+''' </summary>
+Friend Module DesignerHost
+
+    ''' <summary>
+    ''' Shows a new main window as the program does; the donation screen that its Load opens is
+    ''' closed once it shows.
+    ''' </summary>
+    Friend Function OpenDesigner() As frmDipoleDesigner
+        Dim frm As New frmDipoleDesigner
+        Using donation As New FormWatcher(Of frmAboutWithDonations)(Function(f) f.lblDonations.Text)
+            frm.Show()
+        End Using
+        Return frm
+    End Function
+
+    ''' <summary>
+    ''' Runs the window's own timer tick, as its 100 ms timer would.
+    ''' </summary>
+    Friend Sub Tick(ByVal frm As frmDipoleDesigner)
+        GetType(Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.tmrMain, {EventArgs.Empty})
+    End Sub
+
+End Module
+
 ''' <summary>
 ''' Watches, while the program runs a message loop of its own (a modal dialog, the splash's wait),
 ''' for a visible form of type T. Once found, Reader reads it into Result, and a modal form is then
