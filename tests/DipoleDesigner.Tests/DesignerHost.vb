@@ -20,6 +20,19 @@ Friend Module DesignerHost
     End Function
 
     ''' <summary>
+    ''' Opens a new main window, picks a design with its toolbar button, types 7 MHz and the second
+    ''' value, and runs a tick.
+    ''' </summary>
+    Friend Function OpenDesign(ByVal TypeButton As Func(Of frmDipoleDesigner, ToolStripButton), ByVal Parameter2 As String) As frmDipoleDesigner
+        Dim frm As frmDipoleDesigner = OpenDesigner()
+        TypeButton(frm).PerformClick()
+        frm.txtFrequency.Text = "7"
+        frm.txtParameter2.Text = Parameter2
+        Tick(frm)
+        Return frm
+    End Function
+
+    ''' <summary>
     ''' Runs the window's own timer tick, as its 100 ms timer would.
     ''' </summary>
     Friend Sub Tick(ByVal frm As frmDipoleDesigner)

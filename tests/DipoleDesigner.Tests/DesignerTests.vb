@@ -26,9 +26,7 @@ Public Class DesignerTests
 
     <Fact>
     Public Sub StandardDesignAt7MHz()
-        Dim frm As frmDipoleDesigner = OpenDesigner()
-        frm.txtFrequency.Text = "7"
-        Tick(frm)
+        Dim frm As frmDipoleDesigner = OpenDesign(Function(f) f.tsbtnSTD, "")
         AssertRow(frm.lblTotalFeet, frm.lblTotalInches, "66", "9.26")
         AssertRow(frm.lblResult2Feet, frm.lblResult2Inches, "33", "4.63")
         frm.Close()
@@ -36,11 +34,7 @@ Public Class DesignerTests
 
     <Fact>
     Public Sub OffCentreFedDesignClampsFeedPointTo49()
-        Dim frm As frmDipoleDesigner = OpenDesigner()
-        frm.tsbtnOCF.PerformClick()
-        frm.txtFrequency.Text = "7"
-        frm.txtParameter2.Text = "25"
-        Tick(frm)
+        Dim frm As frmDipoleDesigner = OpenDesign(Function(f) f.tsbtnOCF, "25")
         AssertRow(frm.lblResult2Feet, frm.lblResult2Inches, "16", "8.31")
         AssertRow(frm.lblResult3Feet, frm.lblResult3Inches, "50", "0.94")
         Assert.Equal(Color.White, frm.txtParameter2.BackColor)
@@ -63,11 +57,7 @@ Public Class DesignerTests
 
     <Fact>
     Public Sub CoaxialDesignClampsVelocityFactorTo99()
-        Dim frm As frmDipoleDesigner = OpenDesigner()
-        frm.tsbtnCoax.PerformClick()
-        frm.txtFrequency.Text = "7"
-        frm.txtParameter2.Text = "66"
-        Tick(frm)
+        Dim frm As frmDipoleDesigner = OpenDesign(Function(f) f.tsbtnCoax, "66")
         AssertRow(frm.lblTotalFeet, frm.lblTotalInches, "66", "9.26")
         AssertRow(frm.lblResult2Feet, frm.lblResult2Inches, "44", "0.83")
         AssertRow(frm.lblResult3Feet, frm.lblResult3Inches, "22", "0.41")

@@ -9,6 +9,7 @@ Public Class PrintTests
 
     Private Shared Function DrawSheet(ByVal frm As frmDipoleDesigner, ByVal Handler As String) As Bitmap
         Dim bmpPage As New Bitmap(850, 1100)
+        Assert.True(frm.tsbtnPrint.Enabled)
         Using g As Graphics = Graphics.FromImage(bmpPage)
             g.Clear(Color.White)
             Dim ev As New PrintPageEventArgs(g, New Rectangle(100, 100, 650, 900), New Rectangle(0, 0, 850, 1100), Nothing)
@@ -18,16 +19,6 @@ Public Class PrintTests
         End Using
         frm.Close()
         Return bmpPage
-    End Function
-
-    Private Shared Function DesignedSheet(ByVal TypeButton As Func(Of frmDipoleDesigner, ToolStripButton), ByVal Parameter2 As String, ByVal Handler As String) As Bitmap
-        Dim frm As frmDipoleDesigner = OpenDesigner()
-        TypeButton(frm).PerformClick()
-        frm.txtFrequency.Text = "7"
-        frm.txtParameter2.Text = Parameter2
-        Tick(frm)
-        Assert.True(frm.tsbtnPrint.Enabled)
-        Return DrawSheet(frm, Handler)
     End Function
 
     ''' <summary>
@@ -41,7 +32,7 @@ Public Class PrintTests
 
     <Fact>
     Public Sub StandardSheetDrawsSplitDipoleOverFeedline()
-        Dim bmpPage As Bitmap = DesignedSheet(Function(f) f.tsbtnSTD, "", "pd_STD_PrintPage")
+        Dim bmpPage As Bitmap = DrawSheet(OpenDesign(Function(f) f.tsbtnSTD, ""), "pd_STD_PrintPage")
         AssertInked(bmpPage, 200, 250, 700, 250, 425, 262, 437, 262, 412, 400)
         ' The two legs do not touch.
         Assert.Equal(Color.White.ToArgb(), bmpPage.GetPixel(431, 250).ToArgb())
@@ -49,14 +40,14 @@ Public Class PrintTests
 
     <Fact>
     Public Sub OffCentreFedSheetDrawsLegsIntoBalun()
-        Dim bmpPage As Bitmap = DesignedSheet(Function(f) f.tsbtnOCF, "33", "pd_OCF_PrintPage")
+        Dim bmpPage As Bitmap = DrawSheet(OpenDesign(Function(f) f.tsbtnOCF, "33"), "pd_OCF_PrintPage")
         AssertInked(bmpPage, 180, 250, 700, 250, 260, 265, 290, 265, 250, 320, 262, 420)
         Assert.Equal(Color.White.ToArgb(), bmpPage.GetPixel(275, 250).ToArgb())
     End Sub
 
     <Fact>
     Public Sub CoaxialSheetDropsBothFeedLeadsVertically()
-        Dim bmpPage As Bitmap = DesignedSheet(Function(f) f.tsbtnCoax, "66", "pd_Coax_PrintPage")
+        Dim bmpPage As Bitmap = DrawSheet(OpenDesign(Function(f) f.tsbtnCoax, "66"), "pd_Coax_PrintPage")
         AssertInked(bmpPage, 175, 250, 690, 250, 300, 238, 300, 262)
         ' From the coax boxes down the feedline box, both leads stand on FEEDLINE_L and FEEDLINE_R.
         For Y As Integer = 265 To 445 Step 5
