@@ -29,8 +29,8 @@ Module modCommon
     End Sub
 
     ''' <summary>
-    ''' Closes every open form of the program except the main window, frmDipoleDesigner, and that too when
-    ''' CloseMainForm is True.
+    ''' Closes every open form of the program except the main window, frmDipoleDesigner, and that
+    ''' too when CloseMainForm is True.
     ''' </summary>
     Public Sub ExitProgram(ByVal CloseMainForm As Boolean)
         Dim iForm As Integer
