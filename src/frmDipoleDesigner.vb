@@ -273,14 +273,16 @@ Public Class frmDipoleDesigner
     ''' </summary>
     Private Sub txtParameter2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtParameter2.TextChanged
         Dim clrOriginal As Color
+        ' A pasted value skips the KeyPress filter, so it is held within Int16 until the timer clamps it.
+        Dim dblParameter2 As Double = Math.Max(Math.Min(Val(txtParameter2.Text), Int16.MaxValue), Int16.MinValue)
 
         txtParameter2.BackColor = Color.White
 
         Select Case (Me.AntennaType)
             Case OCF
-                Antenna.FeedPoint = Val(txtParameter2.Text)
+                Antenna.FeedPoint = dblParameter2
             Case COAX
-                Antenna.VelocityFactor = Val(txtParameter2.Text)
+                Antenna.VelocityFactor = dblParameter2
         End Select
 
         Call ClearDisplay()
