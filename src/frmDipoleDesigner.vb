@@ -73,7 +73,7 @@ Public Class frmDipoleDesigner
     ''' The window is restored to Normal first because a minimised window reports an off-screen
     ''' location. Saved as-is, that position would be used at the next start.
     ''' </summary>
-    Private Sub frmVoiceKeyer_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.FormClosing
+    Private Sub frmDipoleDesigner_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.FormClosing
         Me.WindowState = FormWindowState.Normal
         My.Settings.WindowPosition = Me.Location
 
