@@ -545,10 +545,10 @@ Public Class frmDipoleDesigner
     Private Sub CalculateAntenna()
         ' Based on 468 (Constant) / Frequency (MHz) = 1/2-Wave Length in feet, computed in inches:
 
-        Dim G_TO_I_365_294 As Double = 11808
+        Dim dblWavelengthInchesAt1MHz As Double = 11808
 
         ' Compute total length of antenna:
-        Antenna.TotalLength.Length = 0.475 * G_TO_I_365_294 / Antenna.CenterFrequency
+        Antenna.TotalLength.Length = 0.475 * dblWavelengthInchesAt1MHz / Antenna.CenterFrequency
 
         ' Half-wave center-feed, length of each leg:
         Antenna.LegLength.Length = Antenna.TotalLength.Length / 2.0F
