@@ -89,8 +89,6 @@ Public Class frmDipoleDesigner
     Private Sub frmDipoleDesigner_Load(ByVal eventSender As System.Object,
                                        ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Try
-            Dim szMsg As String = ""
-
             Call InitASCII()
 
             Call InitializeProgramInfo(3)
@@ -140,7 +138,6 @@ Public Class frmDipoleDesigner
     ''' </summary>
     Private Sub tmrMain_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrMain.Tick
         Dim iMaxParameter2 As Integer
-        Dim clrOriginal As Color
 
         ' The timer is stopped during the tick and restarted at the end, so the next 100 ms
         ' interval counts from when this work finishes.
@@ -272,7 +269,6 @@ Public Class frmDipoleDesigner
     ''' stores nothing. Resetting the colour to white is what clears a yellow clamp marker.
     ''' </summary>
     Private Sub txtParameter2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtParameter2.TextChanged
-        Dim clrOriginal As Color
         ' A pasted value skips the KeyPress filter, so it is held within Int16 until the timer clamps it.
         Dim dblParameter2 As Double = Math.Max(Math.Min(Val(txtParameter2.Text), Int16.MaxValue), Int16.MinValue)
 
