@@ -872,7 +872,7 @@ Public Class frmDipoleDesigner
 
         ' Feet drops the leftover inches, so one foot is added. At 7 MHz and 66%, 528.83 in (44 ft
         ' 0.83 in) gives 45 ft of coax.
-        strText = Format(CInt(Antenna.CoaxLength.Feet + 1), "##0") & " ft. of 52-Ohm coaxial cable."
+        strText = Format(Antenna.CoaxLength.Feet + 1, "##0") & " ft. of 52-Ohm coaxial cable."
         printFont = New Font("Arial", 10, FontStyle.Regular)
         theStringFormat.Alignment = StringAlignment.Near
         CurrX = SUBTITLE_POS
@@ -880,7 +880,7 @@ Public Class frmDipoleDesigner
         ev.Graphics.DrawString(strText, printFont, System.Drawing.Brushes.Black, CurrX, CurrY, theStringFormat)
 
         ' Two extensions plus two feet: 136.21 in (11 ft) per side gives 24 ft of wire.
-        strText = Format(CInt((2 * Antenna.ExtLength.Feet) + 2), "##0") & " ft. of 12-gauge antenna wire."
+        strText = Format((2 * Antenna.ExtLength.Feet) + 2, "##0") & " ft. of 12-gauge antenna wire."
         printFont = New Font("Arial", 10, FontStyle.Regular)
         theStringFormat.Alignment = StringAlignment.Near
         CurrX = SUBTITLE_POS
@@ -1143,7 +1143,7 @@ Public Class frmDipoleDesigner
         ev.Graphics.DrawString(strText, printFont, System.Drawing.Brushes.Black, CurrX, CurrY, theStringFormat)
 
         ' The total wire plus two feet: 66 ft at 7 MHz gives 68 ft.
-        strText = Format(CInt(Antenna.TotalLength.Feet + 2), "##0") & " ft. of 12-gauge antenna wire."
+        strText = Format(Antenna.TotalLength.Feet + 2, "##0") & " ft. of 12-gauge antenna wire."
         printFont = New Font("Arial", 10, FontStyle.Regular)
         theStringFormat.Alignment = StringAlignment.Near
         CurrX = SUBTITLE_POS
@@ -1354,7 +1354,7 @@ Public Class frmDipoleDesigner
         CurrY = CurrY + (3 * printFont.Height)
         ev.Graphics.DrawString(strText, printFont, System.Drawing.Brushes.Black, CurrX, CurrY, theStringFormat)
 
-        strText = Format(CInt(Antenna.TotalLength.Feet + 2), "##0") & " ft. of 12-gauge antenna wire."
+        strText = Format(Antenna.TotalLength.Feet + 2, "##0") & " ft. of 12-gauge antenna wire."
         printFont = New Font("Arial", 10, FontStyle.Regular)
         theStringFormat.Alignment = StringAlignment.Near
         CurrX = SUBTITLE_POS
