@@ -1295,19 +1295,19 @@ Public Class frmDipoleDesigner
         X1 = LEFT_SIDE_R
         Y1 = ANT_POS
         CurrX = LEFT_SIDE_R
-        CurrY = ANT_POS + 25
+        CurrY = FEEDLINE_T
         ev.Graphics.DrawLine(pen, X1, Y1, CurrX, CurrY)
 
         X1 = RIGHT_SIDE_L
         Y1 = ANT_POS
         CurrX = RIGHT_SIDE_L
-        CurrY = ANT_POS + 25
+        CurrY = FEEDLINE_T
         ev.Graphics.DrawLine(pen, X1, Y1, CurrX, CurrY)
 
         X1 = FEEDLINE_L
-        Y1 = ANT_POS + 25
+        Y1 = FEEDLINE_T
         CurrX = COAX_WIDTH
-        ' The box is 25 wide and 175 tall, from ANT_POS + 25 = 275 down to 450.
+        ' The box is 25 wide and 175 tall, from FEEDLINE_T at 275 down to FEEDLINE_B at 450.
         CurrY = FEEDLINE_B - FEEDLINE_T
         ev.Graphics.DrawRectangle(pen, X1, Y1, CurrX, CurrY)
 
